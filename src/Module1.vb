@@ -34,6 +34,17 @@ Module Module1
     ''' </summary>
     Public dbPath As New String(Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\" & My.Application.Info.AssemblyName & "\Patient Manager.mdb")
     Public pID As Integer = 0, isNewPatient As Boolean = False
+
+    ''' <summary>
+    ''' Opens con on the database at dbPath. With no file there yet, the folder is made and the
+    ''' tables are created from schema.sql, which ships beside the program.
+    ''' </summary>
+    Public Sub OpenDatabase()
+        Dim isNew As Boolean = Not IO.File.Exists(dbPath)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(dbPath))
+        con.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dbPath)
+        If isNew Then con.Execute(IO.File.ReadAllText(Application.StartupPath & "\schema.sql"))
+    End Sub
     Public Sub LoadSettings()
         ' The defaults are used whenever the Options key has no value. The \n pairs are literal
         ' characters in a VB string, not line breaks.

@@ -1,0 +1,22 @@
+-- The tables the program's SQL names, for a new database at dbPath (Module1.OpenDatabase).
+CREATE TABLE ptacc (username1 TEXT, password2 TEXT, accesslvl TEXT, fullname TEXT);
+CREATE TABLE ptInfo (ID INTEGER PRIMARY KEY AUTOINCREMENT, PName TEXT, address TEXT, birthday DATETIME, Age INTEGER, Gender TEXT, Status TEXT, Religion TEXT, ForDays TEXT, Diag_Internal TEXT);
+CREATE TABLE ptComplains (ID INTEGER, Complain TEXT);
+CREATE TABLE ptPastIllness (ID INTEGER, PastIllness TEXT);
+CREATE TABLE ptAllergies (ID INTEGER, Allergies TEXT);
+CREATE TABLE ptFamilyHistory (ID INTEGER, FamilyHistory TEXT);
+CREATE TABLE ptSigns (ID INTEGER, Sign TEXT);
+CREATE TABLE ptDiseases (ID INTEGER, Disease TEXT);
+CREATE TABLE ptAdvisedInvestigation (ID INTEGER, Tests TEXT);
+CREATE TABLE ptPrescription (ID INTEGER, Variety TEXT, Amount TEXT, Dosage TEXT, Food TEXT);
+CREATE TABLE ptDiag (ID INTEGER, OnDate DATETIME, Weight TEXT, BP TEXT, T TEXT, PR TEXT, RR TEXT);
+CREATE TABLE ptComplainsHistory (ID INTEGER, OnDate DATETIME, Complain TEXT);
+CREATE TABLE ptSignsHistory (ID INTEGER, OnDate DATETIME, Sign TEXT);
+CREATE TABLE ptAdvisedInvestigationHistory (ID INTEGER, OnDate DATETIME, Tests TEXT);
+CREATE TABLE ptPrescriptionHistory (ID INTEGER, OnDate DATETIME, Variety TEXT, Amount TEXT, Dosage TEXT, Food TEXT);
+CREATE TABLE DrugList (ID INTEGER PRIMARY KEY AUTOINCREMENT, DrugName TEXT, Dose INTEGER, Allergies TEXT, MoA TEXT, PK TEXT, TI TEXT, SP TEXT, mg INTEGER, unit TEXT, Food TEXT, Frequency TEXT);
+CREATE TABLE DrugExceptions (DrugName TEXT, Disease TEXT);
+CREATE TABLE DrugInteraction (DrugName TEXT, DIA TEXT);
+CREATE TABLE Diseases (Disease TEXT);
+CREATE TABLE VarietyList (ID INTEGER PRIMARY KEY AUTOINCREMENT, Variety TEXT, PrimaryDrug TEXT, Packaging TEXT, Type TEXT);
+CREATE TABLE VarietyAddnDrugs (ID INTEGER, AddnDrugName TEXT, Qty INTEGER);
