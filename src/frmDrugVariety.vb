@@ -100,11 +100,11 @@ Public Class frmDrugVariety
         If cmbVariety.Text <> "" And Me.varietyID <> 0 Then
             ' The row is deleted only when both the ID and the shown name match.
             con.Execute("DELETE FROM VarietyList WHERE ID=" & varietyID.ToString() & " and Variety like '" & Replace(cmbVariety.Text, "'", "''") & "'")
-            cmbVariety.Items.Remove(cmbVariety.Text)
             If frmPatient.IsHandleCreated Then
                 frmPatient.cmbVariety.Items.Remove(cmbVariety.Text)
-                frmPatient.cmbVariety.SelectedIndex = 0
+                If frmPatient.cmbVariety.Items.Count > 0 Then frmPatient.cmbVariety.SelectedIndex = 0
             End If
+            cmbVariety.Items.Remove(cmbVariety.Text)
             If cmbVariety.Items.Count > 0 Then
                 cmbVariety.SelectedIndex = 0
             End If
