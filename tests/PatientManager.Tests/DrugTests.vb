@@ -124,4 +124,13 @@ Public Class DrugTests
         Answering(AddressOf drugs.btnSaveDrug.PerformClick)
         Assert.Equal("&Fix (1) Incomplete Drugs", drugs.btnIncompleteDrug.Text)
     End Sub
+
+    <Fact>
+    Public Sub DoseAndMgTakeDigitsOnly()
+        NewDatabase()
+        Dim drugs As frmDrugs = OpenDrugs()
+        For Each box As TextBox In {drugs.txtDose, drugs.txtMg}
+            Assert.Equal({False, True, False}, {"7"c, "a"c, ChrW(8)}.Select(Function(c) PressChar(box, c)))
+        Next
+    End Sub
 End Class

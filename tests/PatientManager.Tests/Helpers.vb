@@ -79,4 +79,13 @@ Friend Module Helpers
     Friend Sub PressKey(ByVal control As Control, ByVal key As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, New Object() {New KeyEventArgs(key)})
     End Sub
+
+    ''' <summary>
+    ''' Raises the control's KeyPress for c and tells whether the control refused it.
+    ''' </summary>
+    Friend Function PressChar(ByVal control As Control, ByVal c As Char) As Boolean
+        Dim e As New KeyPressEventArgs(c)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, New Object() {e})
+        Return e.Handled
+    End Function
 End Module

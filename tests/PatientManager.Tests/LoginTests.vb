@@ -3,9 +3,15 @@ Public Class LoginTests
     <Fact>
     Public Sub WithNoAccountThePatientScreenOpensWithoutLogin()
         NewDatabase()
+        ' The login form opens the database and reads the settings itself.
+        con = New ADODB.Connection
+        docName = Nothing
         Dim login As frmLogin = Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
+        Assert.Empty(Answering(Sub()
+                                   login.Show()
+                                   Application.DoEvents()
+                               End Sub))
+        Assert.Equal("Dr. XYZ", docName)
         Assert.True(Forms.frmPatient.Visible)
         Assert.False(login.Visible)
     End Sub
@@ -17,6 +23,7 @@ Public Class LoginTests
         Dim login As frmLogin = Forms.frmLogin
         login.Show()
         Application.DoEvents()
+        Assert.Equal({"Please fill User Name..."}, Answering(AddressOf login.btnLogin.PerformClick))
         login.txtUserName.Text = "doc"
         login.txtPassword.Text = "wrong"
         Assert.Equal({"Wrong User Name or Password."}, Answering(AddressOf login.btnLogin.PerformClick))
