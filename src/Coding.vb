@@ -240,8 +240,9 @@ Module Coding
             End If
             tmpstr = tmpstr + rec.Fields.Item("Dosage").Value.ToString + " - "
             If rec.Fields.Item("Food").Value.ToString <> "---" Then
-                tmpstr = tmpstr + rec.Fields.Item("Food").Value.ToString + vbCrLf + vbCrLf
+                tmpstr = tmpstr + rec.Fields.Item("Food").Value.ToString
             End If
+            tmpstr = tmpstr + vbCrLf + vbCrLf
             rec.MoveNext()
             ssql = tmpstr + ssql
         Loop
