@@ -77,6 +77,7 @@ Module Coding
             AccOwner = rec.Fields.Item("fullname").Value.ToString
             rec.MoveNext()
         Loop
+        rec.Close()
     End Function
     Sub PrintHDiagnosis(ByRef id As Integer)
         Dim rpt As String = Application.StartupPath() + "\rptHPrescription.rpt"
@@ -238,9 +239,9 @@ Module Coding
             If rec.Fields.Item("Amount").Value.ToString <> "---" Then
                 tmpstr = tmpstr + rec.Fields.Item("Amount").Value.ToString + " - "
             End If
-            tmpstr = tmpstr + rec.Fields.Item("Dosage").Value.ToString + " - "
+            tmpstr = tmpstr + rec.Fields.Item("Dosage").Value.ToString
             If rec.Fields.Item("Food").Value.ToString <> "---" Then
-                tmpstr = tmpstr + rec.Fields.Item("Food").Value.ToString
+                tmpstr = tmpstr + " - " + rec.Fields.Item("Food").Value.ToString
             End If
             tmpstr = tmpstr + vbCrLf + vbCrLf
             rec.MoveNext()
@@ -392,7 +393,6 @@ Module Coding
                 End If
                 rec.MoveNext()
             Loop
-            rec.Close()
             ParamFieldef = ParamFieldefs.Item("txtMeasurements")
             ParamVal = ParamFieldef.CurrentValues
             ParamDiscreteVal = New ParameterDiscreteValue()
@@ -400,6 +400,7 @@ Module Coding
             ParamVal.Add(ParamDiscreteVal)
             ParamFieldef.ApplyCurrentValues(ParamVal)
         End If
+        rec.Close()
         LoadReportsCR(Myrpt)
     End Sub
     Sub PrintPatientInfo(ByRef id As Integer)

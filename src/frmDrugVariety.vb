@@ -194,6 +194,7 @@ Public Class frmDrugVariety
 
             txtQty.Text = ""
             RefreshAddnDrugs()
+            RefreshIncompleteMedicines()
             cmbAddnDrugs.Focus()
         End If
     End Sub
@@ -245,6 +246,7 @@ Public Class frmDrugVariety
             ' Yes removes the row from the database; No or Cancel keeps both the database row and
             ' the grid row.
             con.Execute("DELETE FROM VarietyAddnDrugs WHERE ID=" & varietyID & " AND AddnDrugName like '" & Replace(CStr(e.Row.Cells(0).Value), "'", "''") & "'")
+            RefreshIncompleteMedicines()
         Else
             e.Cancel = True
         End If

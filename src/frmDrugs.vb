@@ -175,7 +175,7 @@ Public Class frmDrugs
     End Sub
 
     Private Sub btnAddDisease_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDisease.Click
-        If cmbDiseases.Text = "" Then
+        If cmbDiseases.Text = "" Or cmbDrug.Text = "" Then
             cmbDiseases.Focus()
             Exit Sub
         End If

@@ -52,7 +52,7 @@ Public Class ReportTests
         Assert.Contains("Wt: 58 kgs", text)
         Assert.DoesNotContain("BP:", text)
         Assert.Contains("Crocin" & vbCrLf & "   10 - 1-0-1 - After Food", text)
-        Assert.Contains("Benadryl" & vbCrLf & "   0-0-1 - " & vbCrLf & vbCrLf & "Crocin", text)
+        Assert.Contains("Benadryl" & vbCrLf & "   0-0-1" & vbCrLf & vbCrLf & "Crocin", text)
         Assert.Contains("For 5 Days", text)
     End Sub
 
