@@ -96,7 +96,7 @@ Public Class frmDrugVariety
         RefreshIncompleteMedicines()
     End Sub
 
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteVariety.Click
+    Private Sub btnDeleteVariety_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteVariety.Click
         If cmbVariety.Text <> "" And Me.varietyID <> 0 Then
             ' The row is deleted only when both the ID and the shown name match.
             con.Execute("DELETE FROM VarietyList WHERE ID=" & varietyID.ToString() & " and Variety like '" & Replace(cmbVariety.Text, "'", "''") & "'")

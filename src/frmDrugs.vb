@@ -421,7 +421,7 @@ Public Class frmDrugs
         End If
     End Sub
 
-    Private Sub cmbDrugIR_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbDrugIA.KeyDown
+    Private Sub cmbDrugIA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbDrugIA.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendKeys.Send("{TAB}")
         End If

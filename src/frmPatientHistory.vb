@@ -38,7 +38,7 @@ Public Class frmPatientHistory
         rs.Close()
     End Sub
 
-    Private Sub frmDrugVariety_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPatientHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
