@@ -1,6 +1,6 @@
 Public Class frmDrugVariety
     Public varietyID As Integer
-    Public incomplete_drug_str As String
+    Public incomplete_variety_str As String
 
     Public Sub LoadDrugs()
         cmbAddnDrugs.Items.Clear()
@@ -43,7 +43,7 @@ Public Class frmDrugVariety
             btnIncompleteVariety.Text = "&Fix (" + rs.RecordCount.ToString + ") Incomplete Medicines"
             ' Only the first returned name is kept, so the Fix button opens one incomplete variety
             ' per click.
-            incomplete_drug_str = rs.Fields("Variety").Value.ToString()
+            incomplete_variety_str = rs.Fields("Variety").Value.ToString()
         Else
             btnIncompleteVariety.Visible = False
         End If
@@ -270,7 +270,7 @@ Public Class frmDrugVariety
 
     Private Sub btnIncompleteVariety_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIncompleteVariety.Click
         ' Setting Text raises TextChanged, which loads the chosen variety.
-        cmbVariety.Text = Me.incomplete_drug_str
+        cmbVariety.Text = Me.incomplete_variety_str
 
     End Sub
 End Class
